@@ -1,0 +1,31 @@
+-- Tables read by the Previous Assessment History page (PostgreSQL).
+CREATE TABLE HOSPITAL (
+    HO_CODE varchar(10) PRIMARY KEY,
+    HO_NAME varchar(100) NOT NULL,
+    HO_DECIMAL integer NOT NULL
+);
+
+CREATE TABLE ROOMCATEGORY (
+    RC_CODE varchar(10) PRIMARY KEY,
+    RC_DESC varchar(10) NOT NULL
+);
+
+CREATE TABLE ASSESSMENTREASON (
+    AR_CODE varchar(10) PRIMARY KEY,
+    AR_DESC varchar(10) NOT NULL
+);
+
+CREATE TABLE PASSESSMENT (
+    PAN_CODE integer PRIMARY KEY,
+    PAC_ASSMENTNO varchar(20) NOT NULL,
+    HO_CODE varchar(10) NOT NULL REFERENCES HOSPITAL,
+    PT_NO varchar(20) NOT NULL,
+    IP_NO varchar(20),
+    PATIENTNAME varchar(100) NOT NULL,
+    PAN_DATE date NOT NULL,
+    DOCTORNAME varchar(100),
+    RC_CODE varchar(10) REFERENCES ROOMCATEGORY,
+    AR_CODE varchar(10) REFERENCES ASSESSMENTREASON,
+    PAN_ESTAMOUNT numeric(14, 4) NOT NULL DEFAULT 0,
+    PSTATUS varchar(20) NOT NULL
+);

@@ -1,0 +1,51 @@
+''' <summary>
+''' One test a job of the Previous Assessment History page, over HTTP against the started site
+''' with the sample data loaded.
+''' </summary>
+Public Class PageTests
+
+    <Fact>
+    Public Sub J1_OpensWithTheLastYearOfThePatientsAssessmentsOfTheSignedInHospital()
+        Dim page As String = New Site().GetText(Site.PageUrl & "?PTNO=%20pt0002")
+
+        ' The older assessment (16) and the other hospital's (17) are PT0002's too.
+        Assert.Equal(Site.Expected(1, 3, 5, 7, 9, 11, 13, 15), Site.Codes(page))
+        Assert.Contains("value=""" & Site.Day(Today.AddYears(-1)) & """", page)
+        Assert.Contains("value=""" & Site.Day(Today) & """", page)
+        Assert.Contains("<td align=""left"">" & Site.Day(Today.AddDays(-20)) & "</td>", page)
+        Assert.Contains("<td class=""RightAlign"">1,123.46</td>", page)
+        Assert.Contains("data-status=""Pending"" data-assno=""1""", page)
+    End Sub
+
+    <Fact>
+    Public Sub J2_WithoutSessionSendsToSignInAndBack()
+        Dim site As New Site(signIn:=False)
+        Dim login As HttpResponseMessage = site.Client.GetAsync(Site.PageUrl).Result
+        Assert.Equal("/Login.aspx?ReturnUrl=%2fPAssessment%2fPreviousAssHistory.aspx", login.RequestMessage.RequestUri.PathAndQuery)
+
+        Dim back As HttpResponseMessage = site.Post(login.RequestMessage.RequestUri.PathAndQuery, New Dictionary(Of String, String) From {{"HoCode", "H01"}})
+        Assert.Equal(Site.PageUrl, back.RequestMessage.RequestUri.AbsolutePath)
+        Assert.Equal(Site.Expected(1, 2, 3, 4, 5, 6, 7, 8, 9, 10), Site.Codes(back.Content.ReadAsStringAsync().Result))
+    End Sub
+
+    <Fact>
+    Public Sub J3_SearchListsTheRowsInTheDateRange()
+        Dim page As String = New Site().Search(Today.AddDays(-100), Today.AddDays(-30))
+        Assert.Equal(Site.Expected(2, 3, 4, 5), Site.Codes(page))
+    End Sub
+
+    <Fact>
+    Public Sub J6_SearchWithoutMatchesShowsTheNoRecordsMessage()
+        Dim page As String = New Site().Search(Today, Today)
+        Assert.Empty(Site.Codes(page))
+        Assert.Contains("$('#infodiv').show();$('#divItemSelection').hide();", page)
+    End Sub
+
+    <Fact>
+    Public Sub J7_PagerShowsTheEleventhRowOnwards()
+        Dim site As New Site()
+        Dim page As String = site.PostBack(site.GetText(Site.PageUrl), "grdResults", "Page$2", New Dictionary(Of String, String))
+        Assert.Equal(Site.Expected(11, 12, 13, 14, 15), Site.Codes(page))
+    End Sub
+
+End Class
