@@ -35,6 +35,21 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub J4_RoomCategoryFiltersOnlyWhileItsBoxHasText()
+        Dim site As New Site()
+        Assert.Equal("[{""label"":""ICU"",""value"":""RC1""}]", site.GetText("/PAssessment/AssessmentLookup.ashx?list=room&term=ic"))
+        Assert.Equal(Site.Expected(3, 6, 9, 12, 15), Site.Codes(site.Search(Today.AddYears(-1), Today, room:="ICU", roomCode:="RC1")))
+        Assert.Equal(Site.Expected(1, 2, 3, 4, 5, 6, 7, 8, 9, 10), Site.Codes(site.Search(Today.AddYears(-1), Today, roomCode:="RC1")))
+    End Sub
+
+    <Fact>
+    Public Sub J5_AssessmentReasonFiltersByThePickedCode()
+        Dim site As New Site()
+        Assert.Equal("[{""label"":""Fever"",""value"":""AR1""},{""label"":""Fracture"",""value"":""AR2""}]", site.GetText("/PAssessment/AssessmentLookup.ashx?list=reason&term=F"))
+        Assert.Equal(Site.Expected(4, 8, 12), Site.Codes(site.Search(Today.AddYears(-1), Today, reason:="Fever", reasonCode:="AR1")))
+    End Sub
+
+    <Fact>
     Public Sub J6_SearchWithoutMatchesShowsTheNoRecordsMessage()
         Dim page As String = New Site().Search(Today, Today)
         Assert.Empty(Site.Codes(page))

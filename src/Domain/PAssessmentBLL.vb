@@ -24,6 +24,17 @@ Namespace Cylaza.Sysatro.CAS.Domain
             Return DataHelper.GetDataTable(sql & " ORDER BY A.PAN_DATE DESC, A.PAN_CODE DESC", hospitalCode, patientNo, assCode, roomCode)
         End Function
 
+        ''' <summary>
+        ''' The room categories (list "room") or assessment reasons (any other list) whose description
+        ''' starts with the term, ignoring case, as label (description) and value (code).
+        ''' </summary>
+        Public Function GetSuggestions(ByVal list As String, ByVal term As String) As DataTable
+            Dim sql As String = If(list = "room",
+                "SELECT RC_DESC AS label, RC_CODE AS value FROM ROOMCATEGORY WHERE starts_with(lower(RC_DESC), lower(@p0))",
+                "SELECT AR_DESC AS label, AR_CODE AS value FROM ASSESSMENTREASON WHERE starts_with(lower(AR_DESC), lower(@p0))")
+            Return DataHelper.GetDataTable(sql & " ORDER BY label", term)
+        End Function
+
     End Class
 
 End Namespace
