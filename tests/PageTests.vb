@@ -63,4 +63,14 @@ Public Class PageTests
         Assert.Equal(Site.Expected(11, 12, 13, 14, 15), Site.Codes(page))
     End Sub
 
+    <Fact>
+    Public Sub J8_ViewerShowsTheAssessmentOfTheSignedInHospitalOnly()
+        Dim site As New Site()
+        Dim view As String = site.GetText("/PAssessment/ViewAssessment.ashx?assno=1&status=Pending")
+        Assert.Contains("<td>AS0001</td>", view)
+        Assert.Contains("<td>" & Site.Day(Today.AddDays(-20)) & "</td>", view)
+        Assert.Contains("<td>1,123.46</td>", view)
+        Assert.Contains("Assessment not found.", site.GetText("/PAssessment/ViewAssessment.ashx?assno=17&status=Pending"))
+    End Sub
+
 End Class

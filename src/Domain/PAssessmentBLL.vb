@@ -25,6 +25,13 @@ Namespace Cylaza.Sysatro.CAS.Domain
         End Function
 
         ''' <summary>
+        ''' The hospital's assessment with that PAN_CODE, with the grid's columns.
+        ''' </summary>
+        Public Function GetAssessment(ByVal panCode As Integer, ByVal hospitalCode As String) As DataTable
+            Return DataHelper.GetDataTable(SelectAssessments & " AND A.PAN_CODE = @p1", hospitalCode, panCode)
+        End Function
+
+        ''' <summary>
         ''' The room categories (list "room") or assessment reasons (any other list) whose description
         ''' starts with the term, ignoring case, as label (description) and value (code).
         ''' </summary>
