@@ -11,10 +11,11 @@ Partial Public Class PAssessment_PreviousAssHistory
     Private _genfun As New GenFunction
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        If Not IsPostBack Then
-            Dim oGenFunction As New GenFunction
-            oGenFunction.CheckSession()
+        ' Postbacks check the session too: the search and the pager read it.
+        Dim oGenFunction As New GenFunction
+        oGenFunction.CheckSession()
 
+        If Not IsPostBack Then
             ' The one-year default applies only on the first load.
             If txtFrmAssess.Value = "" Then
                 txtToAssess.Value = Today.Date.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
@@ -62,13 +63,16 @@ Partial Public Class PAssessment_PreviousAssHistory
             sRoomDesc = ""
         End If
 
-        ' This part opens the BETWEEN clause that the next part completes, so it must come first.
+        ' This part opens the BETWEEN clause that the next part completes, so it must come first;
+        ' without both dates no date filter applies.
         ' Dates are written back as dd/MM/yyyy to match the TO_DATE mask.
         If _genfun.ConvertToDate(txtFrmAssess.Value.Trim, sFrmDate, "dd/MM/yyyy") Then
             filterDate = " BETWEEN TO_DATE('" & sFrmDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) & "','dd/MM/yyyy') "
         End If
-        If _genfun.ConvertToDate(txtToAssess.Value.Trim, sToDate, "dd/MM/yyyy") Then
+        If filterDate <> "" AndAlso _genfun.ConvertToDate(txtToAssess.Value.Trim, sToDate, "dd/MM/yyyy") Then
             filterDate = filterDate & " AND TO_DATE('" & sToDate.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture) & "','dd/MM/yyyy') "
+        Else
+            filterDate = ""
         End If
 
         sHospitalCode = Session("HoCode").ToString.Trim

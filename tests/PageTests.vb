@@ -26,12 +26,21 @@ Public Class PageTests
         Dim back As HttpResponseMessage = site.Post(login.RequestMessage.RequestUri.PathAndQuery, New Dictionary(Of String, String) From {{"HoCode", "H01"}})
         Assert.Equal(Site.PageUrl, back.RequestMessage.RequestUri.AbsolutePath)
         Assert.Equal(Site.Expected(1, 2, 3, 4, 5, 6, 7, 8, 9, 10), Site.Codes(back.Content.ReadAsStringAsync().Result))
+
+        ' A search after the session is gone goes to the sign-in too.
+        Dim expired As String = New Site(signIn:=False).PostBack(New Site().GetText(Site.PageUrl), "btnSearchAssessment", "", New Dictionary(Of String, String))
+        Assert.Contains("name=""HoCode""", expired)
     End Sub
 
     <Fact>
     Public Sub J3_SearchListsTheRowsInTheDateRange()
-        Dim page As String = New Site().Search(Today.AddDays(-100), Today.AddDays(-30))
-        Assert.Equal(Site.Expected(2, 3, 4, 5), Site.Codes(page))
+        Dim site As New Site()
+        Assert.Equal(Site.Expected(2, 3, 4, 5), Site.Codes(site.Search(Today.AddDays(-100), Today.AddDays(-30))))
+
+        ' Without both dates no date filter applies.
+        Dim page As String = site.GetText(Site.PageUrl)
+        Assert.Equal(Site.Expected(1, 2, 3, 4, 5, 6, 7, 8, 9, 10), Site.Codes(site.PostBack(page, "btnSearchAssessment", "", New Dictionary(Of String, String) From {{"txtFrmAssess", ""}})))
+        Assert.Equal(Site.Expected(1, 2, 3, 4, 5, 6, 7, 8, 9, 10), Site.Codes(site.PostBack(page, "btnSearchAssessment", "", New Dictionary(Of String, String) From {{"txtToAssess", "31/02/2026"}})))
     End Sub
 
     <Fact>
