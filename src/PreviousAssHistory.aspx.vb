@@ -37,17 +37,17 @@ Partial Public Class PAssessment_PreviousAssHistory
 
         Dim sFrmDate As Date
         Dim sToDate As Date
+        Dim sPatientNo As String = ""
         Dim sRoomCode As String = ""
-        Dim sRoomDesc As String = ""
         Dim oPatientBll As New PatientBLL
         Dim ds As New DataTable
         Dim filterDate As String = ""
         Dim sAssCode As String
         Dim sHospitalCode As String = ""
 
-        sRoomCode = Request("PTNO")
+        sPatientNo = Request("PTNO")
 
-        sRoomCode = oPatientBll.PatientNumberConvert(sRoomCode).Trim
+        sPatientNo = oPatientBll.PatientNumberConvert(sPatientNo).Trim
         ' The hidden code is used only while the visible text box has text, so a code left behind
         ' after clearing the box is ignored.
         If Not IsNothing(hidAssCode.Value.Trim) And txtAss.Value <> "" Then
@@ -58,9 +58,9 @@ Partial Public Class PAssessment_PreviousAssHistory
 
 
         If Not IsNothing(hidRoomCode.Value.Trim()) And txtRoom.Value <> "" Then
-            sRoomDesc = hidRoomCode.Value
+            sRoomCode = hidRoomCode.Value
         Else
-            sRoomDesc = ""
+            sRoomCode = ""
         End If
 
         ' This part opens the BETWEEN clause that the next part completes, so it must come first;
@@ -78,7 +78,7 @@ Partial Public Class PAssessment_PreviousAssHistory
         sHospitalCode = Session("HoCode").ToString.Trim
 
         Dim oPAssessmentBll As New PAssessmentBLL
-        ds = oPAssessmentBll.GetPrevAssHistory(sRoomCode, filterDate, sAssCode, sRoomDesc, sHospitalCode)
+        ds = oPAssessmentBll.GetPrevAssHistory(sPatientNo, filterDate, sAssCode, sRoomCode, sHospitalCode)
 
         If ds.Rows.Count > 0 Then
             _genfun.RunScript(Me, "$('#divItemSelection').show();", True)
