@@ -12,8 +12,7 @@ Partial Public Class PAssessment_PreviousAssHistory
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Postbacks check the session too: the search and the pager read it.
-        Dim oGenFunction As New GenFunction
-        oGenFunction.CheckSession()
+        _genfun.CheckSession()
 
         If Not IsPostBack Then
             ' The one-year default applies only on the first load.
@@ -28,19 +27,19 @@ Partial Public Class PAssessment_PreviousAssHistory
     End Sub
 
     Public Sub loadPrevAssessment()
-        Dim oHoDto As New HospitalDto
+        Dim oHoDto As HospitalDto
         Dim oHoBll As New HospitalBLL
         Dim oCriteria As New Criteria
         oHoDto = oHoBll.Retrieve(oCriteria).ElementAtOrDefault(0)
 
-        Dim Hdecimal As Decimal = Convert.ToDecimal(oHoDto.HospitalDecimal)
+        Dim Hdecimal As Integer = oHoDto.HospitalDecimal
 
         Dim sFrmDate As Date
         Dim sToDate As Date
         Dim sPatientNo As String = ""
         Dim sRoomCode As String = ""
         Dim oPatientBll As New PatientBLL
-        Dim ds As New DataTable
+        Dim ds As DataTable
         Dim filterDate As String = ""
         Dim sAssCode As String
         Dim sHospitalCode As String = ""
@@ -88,7 +87,7 @@ Partial Public Class PAssessment_PreviousAssHistory
             ' Only the current page's rows exist after binding, so the rounding covers just those
             ' rows and must be redone after every bind.
             For i As Integer = 0 To grdResults.Rows.Count - 1
-                grdResults.Rows(i).Cells(8).Text = FormatNumber(grdResults.Rows(i).Cells(8).Text, Convert.ToInt32(Hdecimal))
+                grdResults.Rows(i).Cells(8).Text = FormatNumber(grdResults.Rows(i).Cells(8).Text, Hdecimal)
             Next
 
         Else
