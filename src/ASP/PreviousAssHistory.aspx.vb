@@ -494,15 +494,15 @@ Public Class passessment_previousasshistory_aspx
 
     Private Sub __BuildControl__control20(ByVal __ctrl As System.Web.UI.Control)
 
-        Dim __ctrl22 As System.Web.UI.WebControls.Label
+        Dim __ctrl21 As System.Web.UI.WebControls.Label
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
 
-        __ctrl22 = __BuildControl__control21()
+        __ctrl21 = __BuildControl__control21()
 
-        __parser.AddParsedSubObject(__ctrl22)
+        __parser.AddParsedSubObject(__ctrl21)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    "))
 
@@ -675,15 +675,15 @@ Public Class passessment_previousasshistory_aspx
 
     Private Sub __BuildControl__control31(ByVal __ctrl As System.Web.UI.Control)
 
-        Dim __ctrl33 As System.Web.UI.WebControls.Label
+        Dim __ctrl32 As System.Web.UI.WebControls.Label
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
 
-        __ctrl33 = __BuildControl__control32()
+        __ctrl32 = __BuildControl__control32()
 
-        __parser.AddParsedSubObject(__ctrl33)
+        __parser.AddParsedSubObject(__ctrl32)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    "))
 
@@ -763,15 +763,15 @@ Public Class passessment_previousasshistory_aspx
 
     Private Sub __BuildControl__control36(ByVal __ctrl As System.Web.UI.Control)
 
-        Dim __ctrl35 As System.Web.UI.HtmlControls.HtmlInputImage
+        Dim __ctrl37 As System.Web.UI.HtmlControls.HtmlInputImage
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
 
-        __ctrl35 = __BuildControl__control37()
+        __ctrl37 = __BuildControl__control37()
 
-        __parser.AddParsedSubObject(__ctrl35)
+        __parser.AddParsedSubObject(__ctrl37)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                    "))
 
@@ -921,9 +921,9 @@ Public Class passessment_previousasshistory_aspx
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        Dim __ctrl40 As System.Web.UI.WebControls.GridView = __BuildControlgrdResults()
+        Dim __ctrlgrdResults As System.Web.UI.WebControls.GridView = __BuildControlgrdResults()
 
-        __parser.AddParsedSubObject(__ctrl40)
+        __parser.AddParsedSubObject(__ctrlgrdResults)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    "))
 
@@ -933,15 +933,15 @@ Public Class passessment_previousasshistory_aspx
 
     Private Sub __BuildControl__control12(ByVal __ctrl As System.Web.UI.Control)
 
-        Dim __ctrl41 As System.Web.UI.HtmlControls.HtmlGenericControl
+        Dim __ctrldivItemSelection As System.Web.UI.HtmlControls.HtmlGenericControl
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    "))
 
-        __ctrl41 = __BuildControldivItemSelection()
+        __ctrldivItemSelection = __BuildControldivItemSelection()
 
-        __parser.AddParsedSubObject(__ctrl41)
+        __parser.AddParsedSubObject(__ctrldivItemSelection)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                "))
 
@@ -974,71 +974,71 @@ Public Class passessment_previousasshistory_aspx
     ''' </summary>
     Private Sub __BuildControl__control11(ByVal __ctrl As System.Web.UI.Control)
 
-        Dim __ctrl13 As System.Web.UI.HtmlControls.HtmlInputText
+        Dim __ctrltxtFrmAssess As System.Web.UI.HtmlControls.HtmlInputText
 
-        Dim __ctrl14 As System.Web.UI.HtmlControls.HtmlInputText
+        Dim __ctrltxtToAssess As System.Web.UI.HtmlControls.HtmlInputText
 
-        Dim __ctrl15 As System.Web.UI.HtmlControls.HtmlInputText
+        Dim __ctrltxtRoom As System.Web.UI.HtmlControls.HtmlInputText
 
-        Dim __ctrl16 As System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim __ctrlhidRoomCode As System.Web.UI.HtmlControls.HtmlInputHidden
 
-        Dim __ctrl17 As System.Web.UI.HtmlControls.HtmlInputText
+        Dim __ctrltxtAss As System.Web.UI.HtmlControls.HtmlInputText
 
-        Dim __ctrl18 As System.Web.UI.HtmlControls.HtmlInputHidden
+        Dim __ctrlhidAssCode As System.Web.UI.HtmlControls.HtmlInputHidden
 
-        Dim __ctrl19 As System.Web.UI.HtmlControls.HtmlInputButton
+        Dim __ctrlbtnSearchAssessment As System.Web.UI.HtmlControls.HtmlInputButton
 
-        Dim __ctrl20 As System.Web.UI.UpdatePanel
+        Dim __ctrlupdPanel1 As System.Web.UI.UpdatePanel
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
         __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10200, 653, True))
 
-        __ctrl13 = __BuildControltxtFrmAssess()
+        __ctrltxtFrmAssess = __BuildControltxtFrmAssess()
 
-        __parser.AddParsedSubObject(__ctrl13)
+        __parser.AddParsedSubObject(__ctrltxtFrmAssess)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td >To" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl14 = __BuildControltxtToAssess()
+        __ctrltxtToAssess = __BuildControltxtToAssess()
 
-        __parser.AddParsedSubObject(__ctrl14)
+        __parser.AddParsedSubObject(__ctrltxtToAssess)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td style=""white-space: nowrap;"">Room Category" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl15 = __BuildControltxtRoom()
+        __ctrltxtRoom = __BuildControltxtRoom()
 
-        __parser.AddParsedSubObject(__ctrl15)
+        __parser.AddParsedSubObject(__ctrltxtRoom)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl16 = __BuildControlhidRoomCode()
+        __ctrlhidRoomCode = __BuildControlhidRoomCode()
 
-        __parser.AddParsedSubObject(__ctrl16)
+        __parser.AddParsedSubObject(__ctrlhidRoomCode)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td style=""white-space: nowrap;"">Assessment Reason" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl17 = __BuildControltxtAss()
+        __ctrltxtAss = __BuildControltxtAss()
 
-        __parser.AddParsedSubObject(__ctrl17)
+        __parser.AddParsedSubObject(__ctrltxtAss)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl18 = __BuildControlhidAssCode()
+        __ctrlhidAssCode = __BuildControlhidAssCode()
 
-        __parser.AddParsedSubObject(__ctrl18)
+        __parser.AddParsedSubObject(__ctrlhidAssCode)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    </td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                    <td>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                        "))
 
-        __ctrl19 = __BuildControlbtnSearchAssessment()
+        __ctrlbtnSearchAssessment = __BuildControlbtnSearchAssessment()
 
-        __parser.AddParsedSubObject(__ctrl19)
+        __parser.AddParsedSubObject(__ctrlbtnSearchAssessment)
 
         __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10853, 417, True))
 
-        __ctrl20 = __BuildControlupdPanel1()
+        __ctrlupdPanel1 = __BuildControlupdPanel1()
 
-        __parser.AddParsedSubObject(__ctrl20)
+        __parser.AddParsedSubObject(__ctrlupdPanel1)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "           " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "        </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "            </div>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                "))
 
@@ -1089,27 +1089,27 @@ Public Class passessment_previousasshistory_aspx
 
         ' The ScriptManager is added before the UpdateProgress and UpdatePanels because ASP.NET
         ' AJAX requires it to appear earlier in the tree than any control that uses it.
-        Dim __ctrl21 As System.Web.UI.ScriptManager = __BuildControlScriptManager1()
+        Dim __ctrlScriptManager1 As System.Web.UI.ScriptManager = __BuildControlScriptManager1()
 
-        __parser.AddParsedSubObject(__ctrl21)
+        __parser.AddParsedSubObject(__ctrlScriptManager1)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "          "))
 
-        Dim __ctrl10 As System.Web.UI.UpdateProgress = __BuildControldivLoadMessage()
+        Dim __ctrldivLoadMessage As System.Web.UI.UpdateProgress = __BuildControldivLoadMessage()
 
-        __parser.AddParsedSubObject(__ctrl10)
+        __parser.AddParsedSubObject(__ctrldivLoadMessage)
 
         __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(11270, 444, True))
 
-        Dim __ctrl11 As System.Web.UI.UpdatePanel = __BuildControlUpdatePanel1()
+        Dim __ctrlUpdatePanel1 As System.Web.UI.UpdatePanel = __BuildControlUpdatePanel1()
 
-        __parser.AddParsedSubObject(__ctrl11)
+        __parser.AddParsedSubObject(__ctrlUpdatePanel1)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "              "))
 
-        Dim __ctrl12 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlCallingPageDiv()
+        Dim __ctrlCallingPageDiv As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControlCallingPageDiv()
 
-        __parser.AddParsedSubObject(__ctrl12)
+        __parser.AddParsedSubObject(__ctrlCallingPageDiv)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "        <!--mdl_rigt_cntnt_div-->" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "              " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "             " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "    "))
 
@@ -1128,7 +1128,7 @@ Public Class passessment_previousasshistory_aspx
 
         Dim __ctrl2 As System.Web.UI.HtmlControls.HtmlHead
 
-        Dim __ctrl3 As System.Web.UI.HtmlControls.HtmlForm
+        Dim __ctrlform1 As System.Web.UI.HtmlControls.HtmlForm
 
         Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
@@ -1140,9 +1140,9 @@ Public Class passessment_previousasshistory_aspx
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "<body style=""overflow: hidden;"">" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "    "))
 
-        __ctrl3 = __BuildControlform1()
+        __ctrlform1 = __BuildControlform1()
 
-        __parser.AddParsedSubObject(__ctrl3)
+        __parser.AddParsedSubObject(__ctrlform1)
 
         __parser.AddParsedSubObject(New System.Web.UI.LiteralControl("" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "</body>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "</html>" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)))
 
