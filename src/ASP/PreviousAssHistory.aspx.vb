@@ -48,9 +48,7 @@ Public Class passessment_previousasshistory_aspx
     ''' </summary>
     Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
         Get
-            Dim autoEvents As Boolean = False
-
-            Return autoEvents
+            Return False
         End Get
     End Property
 
@@ -667,8 +665,6 @@ Public Class passessment_previousasshistory_aspx
 
         Dim __ctrl As System.Web.UI.WebControls.Label = CType(sender, System.Web.UI.WebControls.Label)
 
-        Dim Container As System.Web.UI.IDataItemContainer = CType(__ctrl.BindingContainer, System.Web.UI.IDataItemContainer)
-
         __ctrl.Text = System.Convert.ToString(Me.Eval("PSTATUS"), System.Globalization.CultureInfo.CurrentCulture)
 
     End Sub
@@ -752,8 +748,6 @@ Public Class passessment_previousasshistory_aspx
     Public Sub __DataBinding__control37(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim __ctrl As System.Web.UI.HtmlControls.HtmlInputImage = CType(sender, System.Web.UI.HtmlControls.HtmlInputImage)
-
-        Dim Container As System.Web.UI.IDataItemContainer = CType(__ctrl.BindingContainer, System.Web.UI.IDataItemContainer)
 
         CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("data-status", System.Convert.ToString(Me.Eval("PSTATUS"), System.Globalization.CultureInfo.CurrentCulture))
 
