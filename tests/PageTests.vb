@@ -5,7 +5,7 @@
 Public Class PageTests
 
     <Fact>
-    Public Sub J1_OpensWithTheLastYearOfThePatientsAssessmentsOfTheSignedInHospital()
+    Public Sub OpensWithTheLastYearOfThePatientsAssessmentsOfTheSignedInHospital()
         Dim page As String = New Site().GetText(Site.PageUrl & "?PTNO=%20pt0002")
 
         ' The older assessment (16) and the other hospital's (17) are PT0002's too.
@@ -18,7 +18,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub J2_WithoutSessionSendsToSignInAndBack()
+    Public Sub WithoutSessionSendsToSignInAndBack()
         Dim site As New Site(signIn:=False)
         Dim login As HttpResponseMessage = site.Client.GetAsync(Site.PageUrl).Result
         Assert.Equal("/Login.aspx?ReturnUrl=%2fPAssessment%2fPreviousAssHistory.aspx", login.RequestMessage.RequestUri.PathAndQuery)
@@ -33,7 +33,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub J3_SearchListsTheRowsInTheDateRange()
+    Public Sub SearchListsTheRowsInTheDateRange()
         Dim site As New Site()
         Assert.Equal(Site.Expected(2, 3, 4, 5), Site.Codes(site.Search(Today.AddDays(-100), Today.AddDays(-30))))
 
@@ -44,7 +44,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub J4_RoomCategoryFiltersOnlyWhileItsBoxHasText()
+    Public Sub RoomCategoryFiltersOnlyWhileItsBoxHasText()
         Dim site As New Site()
         Assert.Equal("[{""label"":""ICU"",""value"":""RC1""}]", site.GetText("/PAssessment/AssessmentLookup.ashx?list=room&term=ic"))
         Assert.Equal(Site.Expected(3, 6, 9, 12, 15), Site.Codes(site.Search(Today.AddYears(-1), Today, room:="ICU", roomCode:="RC1")))
@@ -52,28 +52,28 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub J5_AssessmentReasonFiltersByThePickedCode()
+    Public Sub AssessmentReasonFiltersByThePickedCode()
         Dim site As New Site()
         Assert.Equal("[{""label"":""Fever"",""value"":""AR1""},{""label"":""Fracture"",""value"":""AR2""}]", site.GetText("/PAssessment/AssessmentLookup.ashx?list=reason&term=F"))
         Assert.Equal(Site.Expected(4, 8, 12), Site.Codes(site.Search(Today.AddYears(-1), Today, reason:="Fever", reasonCode:="AR1")))
     End Sub
 
     <Fact>
-    Public Sub J6_SearchWithoutMatchesShowsTheNoRecordsMessage()
+    Public Sub SearchWithoutMatchesShowsTheNoRecordsMessage()
         Dim page As String = New Site().Search(Today, Today)
         Assert.Empty(Site.Codes(page))
         Assert.Contains("$('#infodiv').show();$('#divItemSelection').hide();", page)
     End Sub
 
     <Fact>
-    Public Sub J7_PagerShowsTheEleventhRowOnwards()
+    Public Sub PagerShowsTheEleventhRowOnwards()
         Dim site As New Site()
         Dim page As String = site.PostBack(site.GetText(Site.PageUrl), "grdResults", "Page$2", New Dictionary(Of String, String))
         Assert.Equal(Site.Expected(11, 12, 13, 14, 15), Site.Codes(page))
     End Sub
 
     <Fact>
-    Public Sub J8_ViewerShowsTheAssessmentOfTheSignedInHospitalOnly()
+    Public Sub ViewerShowsTheAssessmentOfTheSignedInHospitalOnly()
         Dim site As New Site()
         Dim view As String = site.GetText("/PAssessment/ViewAssessment.ashx?assno=1&status=Pending")
         Assert.Contains("<td>AS0001</td>", view)
